@@ -4,6 +4,7 @@ Option Explicit On
 Namespace ASP
 Partial Public Class insurance_cashcollection_aspx
     Inherits Global.NS_DischargeRequest
+    Implements Global.System.Web.SessionState.IRequiresSessionState
 
     Private Shared __stringResource As Object
 
