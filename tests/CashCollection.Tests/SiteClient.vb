@@ -28,8 +28,8 @@ Public Class SiteClient
 
     Public Property LastUrl As Uri
 
-    Private Function Send(method As HttpMethod, url As String, content As HttpContent) As String
-        Using request As New HttpRequestMessage(method, url) With {.Content = content}
+    Private Function Send(method As HttpMethod, path As String, content As HttpContent) As String
+        Using request As New HttpRequestMessage(method, path) With {.Content = content}
             Dim response = http.SendAsync(request).Result
             LastUrl = response.RequestMessage.RequestUri
             Html = response.Content.ReadAsStringAsync().Result
