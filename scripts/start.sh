@@ -71,7 +71,7 @@ nohup fastcgi-mono-server4 /applications=/:"$SITE"/ /socket=tcp:127.0.0.1:$FASTC
 echo $! > "$RUN/fastcgi.pid"
 /usr/sbin/nginx -c "$RUN/nginx.conf"
 for _ in $(seq 60); do
-    if curl -s -o /dev/null "http://127.0.0.1:$PORT/Login.aspx"; then
+    if curl -sf -o /dev/null "http://127.0.0.1:$PORT/Login.aspx"; then
         echo "Cash collection: http://127.0.0.1:$PORT/Insurance/CashCollection.aspx"
         exit 0
     fi
