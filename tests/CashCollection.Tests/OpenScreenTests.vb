@@ -15,6 +15,22 @@ Public Class OpenScreenTests
     End Sub
 
     <Fact>
+    Public Sub PageCarriesItsMarkupScriptAndLibraries()
+        Dim site = SiteClient.SignedIn()
+        Dim html = site.Open("?Page=N&TDSEdit=a'b")
+        For Each part In {"<!DOCTYPE html>", "id=""divMessage""", "id=""overlay""", "id=""dialogCheque""", "id=""divconfirmation""",
+                          "function ShowError(", "function SelectCounter(", "function ShowPrintDialogBox(", "function numDotOnly(",
+                          "var sPage = 'N';", "var sTDSEdit = 'a\u0027b';", "$('#btnClearDummy').trigger(""click"");", "</html>"}
+            Assert.Contains(part, html)
+        Next
+        Using http As New Net.Http.HttpClient()
+            For Each library In {"/Scripts/jquery.min.js", "/Scripts/jquery-ui.min.js"}
+                Assert.True(http.GetAsync(SiteClient.BaseUrl & library).Result.IsSuccessStatusCode, library)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub WithoutSignInGoesToSignIn()
         Dim site As New SiteClient()
         site.Open()
