@@ -91,6 +91,15 @@ Public Class SaveTests
     End Sub
 
     <Fact>
+    Public Sub FailedSaveIsReportedAndNothingStored()
+        Dim site = SiteClient.SignedIn()
+        Dim count = Database.Scalar("SELECT count(*) FROM receipt")
+        Dim html = Save(site, "txtCash=5;chkPatient=on;txtPatient=000003;txtFromdate={today};txtTodate={today};txtCurrent=")
+        Assert.Contains("ShowError('Failed to save','Error');", html)
+        Assert.Equal(count, Database.Scalar("SELECT count(*) FROM receipt"))
+    End Sub
+
+    <Fact>
     Public Sub PatientAdvanceRecordsCreditWithCustomer()
         Dim html = Save(SiteClient.SignedIn(), "txtCash=300;chkPatient=on;txtPatient=000003;hdnCustomerCode=C002;" &
                         "txtFromdate={today};txtTodate={nextyear};txtCurrent=300")
