@@ -22,7 +22,11 @@ fi
 "$ROOT/scripts/stop.sh" >/dev/null 2>&1 || true
 
 # Database: cluster 15 main, role and database "cas"/"cashcollection" made afresh.
-pg_ctlcluster 15 main start 2>/dev/null || true
+mkdir -p "$RUN"
+if ! pg_isready -q -h 127.0.0.1 -p 5432; then
+    pg_ctlcluster 15 main start
+    touch "$RUN/pg.started"
+fi
 until pg_isready -q -h 127.0.0.1 -p 5432; do sleep 1; done
 psql_admin() { su postgres -c "psql -q -v ON_ERROR_STOP=1 $*"; }
 psql_admin "-c \"DROP DATABASE IF EXISTS cashcollection WITH (FORCE)\""
@@ -33,7 +37,7 @@ PGPASSWORD=cas psql -q -v ON_ERROR_STOP=1 -h 127.0.0.1 -U cas -d cashcollection 
 
 # Build and lay out the site.
 dotnet build src/App.vbproj -c Release -nologo -v q
-rm -rf "$SITE" && mkdir -p "$SITE/bin" "$SITE/Scripts" "$SITE/App_Data" "$SITE/Insurance" "$RUN"
+rm -rf "$SITE" && mkdir -p "$SITE/bin" "$SITE/Scripts" "$SITE/App_Data"
 cp src/bin/Release/*.dll "$SITE/bin/"
 cp site/web.config "$SITE/"
 (cd site && npm install --no-audit --no-fund --silent)
