@@ -8,7 +8,6 @@ Public Class SiteClient
 
     Private ReadOnly http As HttpClient
     Public Property Html As String = ""
-    Public Property Url As String = PagePath
 
     Public Sub New()
         http = New HttpClient(New HttpClientHandler With {.CookieContainer = New CookieContainer(), .AllowAutoRedirect = True}) With {
@@ -28,12 +27,18 @@ Public Class SiteClient
 
     Public Property LastUrl As Uri
 
+    ''' <summary>Where the form posts back: the address of the last page received.</summary>
+    Public ReadOnly Property Url As String
+        Get
+            Return LastUrl.PathAndQuery
+        End Get
+    End Property
+
     Private Function Send(method As HttpMethod, path As String, content As HttpContent) As String
         Using request As New HttpRequestMessage(method, path) With {.Content = content}
             Dim response = http.SendAsync(request).Result
             LastUrl = response.RequestMessage.RequestUri
             Html = response.Content.ReadAsStringAsync().Result
-            Url = LastUrl.PathAndQuery
             Return Html
         End Using
     End Function
