@@ -39,9 +39,10 @@ PGPASSWORD=cas psql -q -v ON_ERROR_STOP=1 -h 127.0.0.1 -U cas -d cashcollection 
 dotnet build src/App.vbproj -c Release -nologo -v q
 rm -rf "$SITE" && mkdir -p "$SITE/bin" "$SITE/Scripts" "$SITE/App_Data"
 cp src/bin/Release/*.dll "$SITE/bin/"
-cp site/web.config "$SITE/"
+cp -r site/web.config site/img "$SITE/"
 (cd site && npm install --no-audit --no-fund --silent)
-cp site/node_modules/jquery/dist/jquery.min.js site/node_modules/jquery-ui/dist/jquery-ui.min.js "$SITE/Scripts/"
+cp site/node_modules/jquery/dist/jquery.min.js site/node_modules/jquery-ui/dist/jquery-ui.min.js \
+   site/node_modules/jquery.maskedinput/src/jquery.maskedinput.js "$SITE/Scripts/"
 cp -r site/node_modules/jquery-ui/dist/themes/base/jquery-ui.min.css site/node_modules/jquery-ui/dist/themes/base/images "$SITE/Scripts/"
 
 # Host: fastcgi-mono-server4 behind nginx.
@@ -62,6 +63,7 @@ http {
         listen 127.0.0.1:$PORT;
         root $SITE;
         location /Scripts/ { }
+        location ~* ^/img/(.+)\$ { alias $SITE/img/\$1; }
         location / {
             include /etc/nginx/fastcgi_params;
             fastcgi_param SCRIPT_FILENAME \$document_root\$fastcgi_script_name;
