@@ -116,7 +116,7 @@ Partial Public Class NS_DischargeRequest
 
                 Else
 
-                    lblCounter.Text = "Counter :" & Request("Counter")
+                    lblCounter.Text = "Counter :" & Server.HtmlEncode(Request("Counter"))
                     hdnCounterCode.Value = Request("CounterCode")
                     hdnmhcode.Value = Request("MHcode")
 

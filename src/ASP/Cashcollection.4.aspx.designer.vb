@@ -151,7 +151,7 @@ Partial Public Class insurance_cashcollection_aspx
         __w.Write("' + '&DoCode=' + '")
         __w.Write(Global.System.Web.HttpUtility.JavaScriptStringEncode(Request("DoCode")))
         __w.Write("' + '&AdmitDate=' + '")
-        __w.Write(Global.System.Web.HttpUtility.JavaScriptStringEncode(Request("DoCode")))
+        __w.Write(Global.System.Web.HttpUtility.JavaScriptStringEncode(Request("AdmitDate")))
         Me.WriteUTF8ResourceString(__w, 46254, 6586, True)
         __w.Write(Global.System.Web.HttpUtility.JavaScriptStringEncode(Request("Page")))
         Me.WriteUTF8ResourceString(__w, 52840, 11917, True)

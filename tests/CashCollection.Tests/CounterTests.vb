@@ -38,6 +38,7 @@ Public Class CounterTests
             Assert.DoesNotContain("ddlclinic", dialog)
             Assert.Contains("value='CN2'>OP Counter</option>", dialog)
             Assert.Contains("No Counter found .", Answer(site.PageMethod("SelectCounter", "{""sMhCode"":""H9""}")))
+            Assert.Contains(">Counter :Fees &amp; Dues</span>", site.Open("?Mode=E&Counter=Fees+%26+Dues&CounterCode=CN2&MHcode=H2"))
         Finally
             Database.Scalar("UPDATE hospital_setup SET hsc_multihosp = 'Y'")
         End Try

@@ -17,10 +17,11 @@ Public Class OpenScreenTests
     <Fact>
     Public Sub PageCarriesItsMarkupScriptAndLibraries()
         Dim site = SiteClient.SignedIn()
-        Dim html = site.Open("?Page=N&TDSEdit=a'b")
+        Dim html = site.Open("?Page=N&TDSEdit=a'b&Pt_No=000001&DoCode=D7&AdmitDate=01/12/2026")
         For Each part In {"<!DOCTYPE html>", "id=""divMessage""", "id=""overlay""", "id=""dialogCheque""", "id=""divconfirmation""",
                           "function ShowError(", "function SelectCounter(", "function ShowPrintDialogBox(", "function numDotOnly(",
-                          "var sPage = 'N';", "var sTDSEdit = 'a\u0027b';", "$('#btnClearDummy').trigger(""click"");", "</html>"}
+                          "var sPage = 'N';", "var sTDSEdit = 'a\u0027b';", "'&DoCode=' + 'D7' + '&AdmitDate=' + '01/12/2026';",
+                          "$('#btnClearDummy').trigger(""click"");", "</html>"}
             Assert.Contains(part, html)
         Next
         Using http As New Net.Http.HttpClient()
