@@ -75,8 +75,10 @@ CREATE TABLE receipt (
     rcn_dd             numeric(14,2) NOT NULL DEFAULT 0,
     rcn_card           numeric(14,2) NOT NULL DEFAULT 0,
     rcn_neft           numeric(14,2) NOT NULL DEFAULT 0,
-    rcd_chqdddate      date,                     -- cheque/DD date, or the card's expiry
-    rcc_chqddno        varchar(30),              -- cheque/DD number, or the card number
+    rcd_chqdddate      date,                     -- cheque/DD date
+    rcc_chqddno        varchar(30),              -- cheque/DD number
+    rcd_cardexpiry     date,
+    rcc_cardno         varchar(30),
     rcc_bank           varchar(100),
     rcc_accno          varchar(30),
     rcc_crname         varchar(100),

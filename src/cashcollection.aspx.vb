@@ -533,19 +533,19 @@ Partial Public Class NS_DischargeRequest
             End If
 
             If Not txtCredit.Text = decimalsetup Then
-                If Not genfunc.ConvertToDate(txtExpiryDate.Text, objcash.ChequeOrDdDate, "dd/MM/yyyy") Then
+                If Not genfunc.ConvertToDate(txtExpiryDate.Text, objcash.CardExpiryDate, "dd/MM/yyyy") Then
                     RunScript("ShowError('Warning','Enter valid expiry date');", False)
                     txtExpiryDate.Text = ""
                     txtExpiryDate.Focus()
                     Return
                 End If
 
-                If objcash.ChequeOrDdDate < Date.Now Then
+                If objcash.CardExpiryDate < Date.Now Then
                     RunScript("ShowError('Warning','Credit card expired');", False)
                     txtExpiryDate.Focus()
                     Return
                 End If
-                objcash.ChequeOrDdNo = txtCardNo.Text
+                objcash.CardNo = txtCardNo.Text
             End If
 
             If dcheque > 0 Or dDD > 0 Then

@@ -63,11 +63,12 @@ Namespace Cylaza.Mediware.CAS.Core
             Dim sql As String =
                 "WITH r AS (INSERT INTO receipt (rc_no, mh_code, rcd_date, cu_code, cn_code, fy_code, us_code, rcn_cash, rcn_chk, rcn_dd," &
                 " rcn_card, rcn_neft, rcd_chqdddate, rcc_chqddno, rcc_bank, rcc_accno, rcc_crname, sw_code, rcc_hosbkccode, bp_code," &
-                " rcc_banktranstype, rcd_neftdate, rcc_neftrefno, rcc_neftbank, da_code, dc_code, rcc_remarks, rcc_patientadvance, rcc_ptno)" &
+                " rcc_banktranstype, rcd_neftdate, rcc_neftrefno, rcc_neftbank, da_code, dc_code, rcc_remarks, rcc_patientadvance, rcc_ptno," &
+                " rcd_cardexpiry, rcc_cardno)" &
                 " SELECT CASE WHEN @p0 <> '' AND NOT EXISTS (SELECT 1 FROM receipt WHERE mh_code = @p1 AND rc_no = @p0) THEN @p0" &
                 " ELSE (" & NextReceiptNo.Replace("@p0", "@p1") & ") END," &
                 " @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12::date, @p13, @p14, @p15, @p16, @p17, @p18, @p19, @p20," &
-                " @p21::date, @p22, @p23, @p24, @p25, @p26, @p27, @p28 RETURNING rcc_slno, rc_no)," &
+                " @p21::date, @p22, @p23, @p24, @p25, @p26, @p27, @p28, @p34::date, @p35 RETURNING rcc_slno, rc_no)," &
                 " pc AS (INSERT INTO patient_credit (ptc_ptno, cu_code, from_date, to_date, credit_limit)" &
                 " SELECT @p29, @p30, @p31::date, @p32::date, @p33 FROM r WHERE @p27 = 'Y'" &
                 " ON CONFLICT (ptc_ptno, cu_code) DO UPDATE SET from_date = excluded.from_date, to_date = excluded.to_date," &
@@ -79,7 +80,8 @@ Namespace Cylaza.Mediware.CAS.Core
                               Blank(c.HospitalBank), Blank(c.Bp_code), Blank(c.ins_Banktranstype), DateOrNull(c.NeftDate), Blank(c.NeftRefNo),
                               Blank(c.NeftBank), Blank(c.DiscountAuthority), Blank(c.DicountCategory), Blank(c.Remarks),
                               If(c.PatientAdvance, "Y", "N"), Blank(c.PatientNo), credit.PatientNo, credit.CustomerCode,
-                              DateOrNull(credit.fromdate), DateOrNull(credit.Todate), credit.CreditLimit)
+                              DateOrNull(credit.fromdate), DateOrNull(credit.Todate), credit.CreditLimit, DateOrNull(c.CardExpiryDate),
+                              Blank(c.CardNo))
             If dt.Rows.Count > 0 Then
                 c.RecieptSlno = dt.Rows(0)("rcc_slno").ToString()
                 c.RecieptNo = dt.Rows(0)("rc_no").ToString()
@@ -100,7 +102,8 @@ Namespace Cylaza.Mediware.CAS.Core
                 " cu.cuc_name, cn.cnc_desc, r.rcn_cash, r.rcn_chk, r.rcn_dd, r.rcn_card, r.rcn_neft," &
                 " r.rcn_cash + r.rcn_chk + r.rcn_dd + r.rcn_card + r.rcn_neft" &
                 " - coalesce((SELECT sum(a.amount) FROM receipt_allocation a WHERE a.rcc_slno = r.rcc_slno), 0) AS balance," &
-                " r.cu_code, r.cn_code, to_char(r.rcd_chqdddate, 'DD/MM/YYYY') AS rcd_chqdddate, r.rcc_chqddno, r.rcc_accno," &
+                " r.cu_code, r.cn_code, to_char(coalesce(r.rcd_chqdddate, r.rcd_cardexpiry), 'DD/MM/YYYY') AS rcd_chqdddate," &
+                " coalesce(r.rcc_chqddno, r.rcc_cardno) AS rcc_chqddno, r.rcc_accno," &
                 " r.rcc_neftbank, r.rcc_neftrefno, to_char(r.rcd_neftdate, 'DD/MM/YYYY') AS rcd_neftdate," &
                 " coalesce(sw.swc_desc, bk.bkc_desc) AS bkc_desc, u.usc_name, r.rcc_hosbkccode, r.rcc_crname, r.da_code, r.dc_code," &
                 " r.sw_code, r.bp_code, r.rcc_slno, r.rcc_bank, r.rcc_ptno, r.rcc_patientadvance AS patientadvance, r.rcc_remarks," &
@@ -110,10 +113,12 @@ Namespace Cylaza.Mediware.CAS.Core
                 " LEFT JOIN app_user u ON u.us_code = r.us_code" &
                 " WHERE r.rcc_cancel = 'N' AND r.mh_code = @p0 AND (@p1 = '' OR r.rc_no = @p1) AND (@p2 = '' OR r.cu_code = @p2)" &
                 " AND (@p3::date IS NULL OR r.rcd_date::date >= @p3::date) AND (@p4::date IS NULL OR r.rcd_date::date <= @p4::date)" &
-                " AND (@p5 = '' OR r.cn_code = @p5) AND (@p6 = '' OR r.rcc_chqddno = @p6) AND (@p7 = '' OR r.rcc_neftrefno = @p7)" &
+                " AND (@p5 = '' OR r.cn_code = @p5) AND (@p6 = '' OR coalesce(r.rcc_chqddno, r.rcc_cardno) = @p6)" &
+                " AND (@p7 = '' OR r.rcc_neftrefno = @p7)" &
                 " AND (@p8 = '' OR r.rcc_hosbkccode = @p8) AND (@p9 = '' OR r.rcc_ptno = @p9)" &
                 " AND (@p10::date IS NULL OR EXISTS (SELECT 1 FROM receipt_refund f WHERE f.rcc_slno = r.rcc_slno AND f.rfd_date = @p10::date))" &
-                " AND (@p11::date IS NULL OR r.rcd_chqdddate = @p11::date) AND (@p12::date IS NULL OR r.rcd_neftdate = @p12::date)" &
+                " AND (@p11::date IS NULL OR coalesce(r.rcd_chqdddate, r.rcd_cardexpiry) = @p11::date)" &
+                " AND (@p12::date IS NULL OR r.rcd_neftdate = @p12::date)" &
                 AmountFilter("r.rcn_cash", cashOp, "@p13") & AmountFilter("r.rcn_chk", chqOp, "@p14") & AmountFilter("r.rcn_neft", bankOp, "@p15") &
                 " ORDER BY r.rcc_slno"
             Return Db.Table(sql, mhCode & "", rcNo & "", cuCode & "", DateOrNull(fromDate), DateOrNull(toDate), cnCode & "", chqNo & "",

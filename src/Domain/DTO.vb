@@ -31,6 +31,8 @@ Namespace Cylaza.Mediware.CAS.Domain
         Public Property NEFTTransfer As Double
         Public Property ChequeOrDdDate As Date
         Public Property ChequeOrDdNo As String = ""
+        Public Property CardExpiryDate As Date
+        Public Property CardNo As String = ""
         Public Property Bank As String = ""
         Public Property AccountNo As String = ""
         Public Property CreditCardName As String = ""

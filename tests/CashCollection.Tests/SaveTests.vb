@@ -19,15 +19,17 @@ Public Class SaveTests
     <Fact>
     Public Sub SavesReceiptWithEveryKindOfAmount()
         Dim site = SiteClient.SignedIn("ADMIN", "H1")
-        Dim html = Save(site, "txtCash=100;txtCheque=50;txtChequeDate={nextyear};txtChequeNo=CH77;txtBank=HDFC Bank;ddlBanks=BK2;" &
+        Dim html = Save(site, "txtCash=100;txtCheque=50;txtChequeDate={today};txtChequeNo=CH77;txtBank=HDFC Bank;ddlBanks=BK2;" &
                         "txtCredit=25;txtCardName=ASHA MENON;txtCardNo=4111;txtExpiryDate={nextyear};ddlSwipe=BK1,SW1;" &
                         "txtTransfer=10;ddl_bankpayment=BP2;txtTransferDate={today};txtRefNo=NEFT9;txtRemarks=first visit")
         Assert.Contains("Data saved successfully. do you want to print?", html)
         Dim slno = site.Value("hdnprint")
         Assert.Equal(site.Value("hdnrno"), Database.Scalar("SELECT rc_no FROM receipt WHERE rcc_slno = @p0", CInt(slno)))
-        Assert.Equal("C001|CN1|H1|ADMIN|100.00|50.00|25.00|10.00|4111|HDFC Bank|ASHA MENON|SW1|BK1|BP2|B|NEFT9|first visit|N",
+        Assert.Equal("C001|CN1|H1|ADMIN|100.00|50.00|25.00|10.00|CH77|" & Today & "|4111|" & NextYear &
+                     "|HDFC Bank|ASHA MENON|SW1|BK1|BP2|B|NEFT9|first visit|N",
                      Database.Scalar("SELECT concat_ws('|', cu_code, cn_code, mh_code, us_code, rcn_cash, rcn_chk, rcn_card, rcn_neft," &
-                                     " rcc_chqddno, rcc_bank, rcc_crname, sw_code, rcc_hosbkccode, bp_code, rcc_banktranstype," &
+                                     " rcc_chqddno, to_char(rcd_chqdddate, 'DD/MM/YYYY'), rcc_cardno, to_char(rcd_cardexpiry, 'DD/MM/YYYY'), rcc_bank," &
+                                     " rcc_crname, sw_code, rcc_hosbkccode, bp_code, rcc_banktranstype," &
                                      " rcc_neftrefno, rcc_remarks, rcc_patientadvance) FROM receipt WHERE rcc_slno = @p0", CInt(slno)))
     End Sub
 
