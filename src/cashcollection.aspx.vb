@@ -301,7 +301,7 @@ Partial Public Class NS_DischargeRequest
         End Try
     End Function
 
-    Public Function Validation(ByVal Cash As Int64, ByVal cheque As Int64, ByVal DD As Int64, ByVal Credit As Int64, ByVal BankTransfer As Int64) As Boolean
+    Public Function Validation(ByVal Cash As Double, ByVal cheque As Double, ByVal DD As Double, ByVal Credit As Double, ByVal BankTransfer As Double) As Boolean
 
         Dim alertst As String = ConfigurationManager.AppSettings("Cashcollectionalert")
         If IsNothing(alertst) Then
@@ -361,7 +361,7 @@ Partial Public Class NS_DischargeRequest
                 Return False
             ElseIf ddlSwipe.SelectedIndex = 0 Then
                 RunScript("ShowError('Warning','Please select Swiping machine')", False)
-                ddlBanks.Focus()
+                ddlSwipe.Focus()
                 Return False
             ElseIf txtBank.Text.Trim.Length = 0 Then
                 RunScript("ShowError('Warning','Please enter card issued bank')", False)
@@ -766,6 +766,7 @@ Partial Public Class NS_DischargeRequest
         Catch ex As Exception
             Dim objGenFunction As New GenFunction
             objGenFunction.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+            Throw
         Finally
 
         End Try
@@ -923,6 +924,7 @@ ResetForm:
 
         Catch ex As Exception
             GenFunc.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+            RunScript("ShowError('Error','Receipt cancel failed')", False)
         End Try
 
     End Sub
