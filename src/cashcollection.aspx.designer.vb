@@ -2,7 +2,7 @@ Option Strict On
 Option Explicit On
 
 
-Partial Public Class NS_DischargeRequest
+Partial Public Class NS_CashCollection
 
     '''<summary>
     '''ScriptManager1 control.

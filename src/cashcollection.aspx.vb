@@ -13,7 +13,7 @@ Imports System.Globalization
 Imports System.Configuration
 
 
-Partial Public Class NS_DischargeRequest
+Partial Public Class NS_CashCollection
     Inherits System.Web.UI.Page
     Private genfun As New GenFunction
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load

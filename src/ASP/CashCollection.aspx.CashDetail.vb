@@ -1,6 +1,6 @@
 Namespace ASP
 Partial Public Class insurance_cashcollection_aspx
-    Inherits Global.NS_DischargeRequest
+    Inherits Global.NS_CashCollection
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControlLabel19() As Global.System.Web.UI.WebControls.Label

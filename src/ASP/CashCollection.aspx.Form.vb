@@ -3,7 +3,7 @@ Option Explicit On
 
 Namespace ASP
 Partial Public Class insurance_cashcollection_aspx
-    Inherits Global.NS_DischargeRequest
+    Inherits Global.NS_CashCollection
     Implements Global.System.Web.SessionState.IRequiresSessionState
 
     Private Shared __stringResource As Object

@@ -8,7 +8,7 @@ Imports System.Web.UI.WebControls
 Imports System.Web.UI.HtmlControls
 Namespace ASP
 Partial Public Class insurance_cashcollection_aspx
-    Inherits Global.NS_DischargeRequest
+    Inherits Global.NS_CashCollection
 
     <DebuggerNonUserCode()>
     Private Sub __BuildControl__control147(ByVal __ctrl As TableItemStyle)

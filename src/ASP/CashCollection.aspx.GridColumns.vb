@@ -4,7 +4,7 @@ Option Explicit On
 
 Namespace ASP
 Partial Public Class insurance_cashcollection_aspx
-    Inherits Global.NS_DischargeRequest
+    Inherits Global.NS_CashCollection
 
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Function __BuildControl__control68() As System.Web.UI.WebControls.BoundField

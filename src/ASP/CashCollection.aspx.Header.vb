@@ -8,7 +8,7 @@ Imports System.Web.UI.WebControls
 Namespace ASP
 <System.Runtime.CompilerServices.CompilerGlobalScope()>
 Partial Public Class insurance_cashcollection_aspx
-    Inherits Global.NS_DischargeRequest
+    Inherits Global.NS_CashCollection
 
     Private Shared __initialized As Boolean
 

@@ -7,7 +7,7 @@ Imports System.Web.UI.WebControls
 
 Namespace ASP
 Partial Public Class insurance_cashcollection_aspx
-    Inherits Global.NS_DischargeRequest
+    Inherits Global.NS_CashCollection
 
     <DebuggerNonUserCode()>
     Private Sub __BuildControl__control17(ByVal cells As HtmlTableCellCollection)
