@@ -34,13 +34,13 @@ Partial Public Class NS_CashCollection
 
 
         Dim DTO As New DTO
-        Dim hdate As New HospitalDto()
+        Dim hospital As New HospitalDto()
         Dim hbll As New HospitalBLL()
         Dim objCriteria As New Criteria()
 
-        hdate = hbll.Retrieve(objCriteria)(0)
+        hospital = hbll.Retrieve(objCriteria)(0)
 
-        hfDecimalCount.Value = Convert.ToDecimal(hdate.HospitalDecimal)
+        hfDecimalCount.Value = Convert.ToDecimal(hospital.HospitalDecimal)
 
         If Not Page.IsPostBack Then
 
@@ -585,11 +585,11 @@ Partial Public Class NS_CashCollection
                 objcash.HospitalBank = ddlBanks.SelectedItem.Value
             End If
             If ddlSwipe.SelectedIndex > 0 Then
-                Dim cnfr = ddlSwipe.SelectedValue.ToString
+                Dim swipeValue = ddlSwipe.SelectedValue.ToString
                 Dim delimiters(0 To 0) As Char
                 delimiters(0) = ","
                 Dim ArrayBank() As String
-                ArrayBank = cnfr.Trim.Split(delimiters)
+                ArrayBank = swipeValue.Trim.Split(delimiters)
                 If ArrayBank.Length > 0 Then
                     If ArrayBank(1) <> "" Then
                         objcash.creditCardswipe_code = ArrayBank(1)
@@ -680,8 +680,8 @@ Partial Public Class NS_CashCollection
     Public Shared Function SelectCounter(ByVal sMhCode As String) As String
         Dim dtCounter As New DataTable()
         Dim HospitalList As DataTable
-        Dim BillingBLL As New IndentBLL
-        HospitalList = BillingBLL.GetMultiHospitalList("", "", "")
+        Dim IndentBLL As New IndentBLL
+        HospitalList = IndentBLL.GetMultiHospitalList("", "", "")
         Dim strHospitalList As New StringBuilder()
         strHospitalList.Append("")
         Try
@@ -832,17 +832,17 @@ Partial Public Class NS_CashCollection
                 GoTo ResetForm
             End If
 
-            Dim ss = InsuranceBLL.CheckForPosting(hdnrcslno.Value.Trim)
+            Dim postingStatus = InsuranceBLL.CheckForPosting(hdnrcslno.Value.Trim)
 
-            If ss <> "Safe" Then
-                RunScript("ShowError('Warning','" & ss & "')", False)
+            If postingStatus <> "Safe" Then
+                RunScript("ShowError('Warning','" & postingStatus & "')", False)
                 GoTo ResetForm
             End If
 
             ReceiptDetl = InsuranceBLL.GetRecieptDetails(DateTime.MinValue, DateTime.MinValue, "", hdnrcslno.Value.Trim, Session("HOCODE"))
 
             Dim existingCount As Integer = InsuranceBLL.GetReceiptdetlcount(RNo, CustCode, CntrCode, hdnrcslno.Value.Trim)
-            Dim custCodeType As String = ""
+            Dim patientNo As String = ""
 
             If existingCount = 0 Then
 
@@ -854,7 +854,7 @@ Partial Public Class NS_CashCollection
                 If Not ReceiptDetl Is Nothing Then
                     If ReceiptDetl.Rows.Count > 0 Then
                         If ReceiptDetl.Rows(0)("PATIENTADVANCE") = "Y" AndAlso Not IsDBNull(ReceiptDetl.Rows(0)("RCC_PTNO")) Then
-                            custCodeType = ReceiptDetl.Rows(0)("RCC_PTNO").ToString
+                            patientNo = ReceiptDetl.Rows(0)("RCC_PTNO").ToString
 
                             dt = InsuranceBLL.GetCreditLimit(ReceiptDetl.Rows(0)("RCC_PTNO").ToString, CustCode)
                             Dim ConvertFlag As Boolean
@@ -883,9 +883,9 @@ Partial Public Class NS_CashCollection
                     End If
                 End If
 
-                Dim cnclresult = InsuranceBLL.ReceiptCollectionCancel(RNo, CustCode, CntrCode, hdnrcslno.Value.Trim, custCodeType, amount)
+                Dim cancelled = InsuranceBLL.ReceiptCollectionCancel(RNo, CustCode, CntrCode, hdnrcslno.Value.Trim, patientNo, amount)
 
-                If cnclresult Then
+                If cancelled Then
                     RunScript("ShowError('Info','Receipt is cancelled')", False)
                 Else
                     RunScript("ShowError('Warning','Receipt cancel failed')", False)
@@ -990,46 +990,46 @@ ResetForm:
     End Sub
     Protected Sub hidShowPatient_ServerClick(sender As Object, e As EventArgs) Handles hidShowPatient.ServerClick
 
-        Dim Gencall As New PatientBLL
-        Dim ds As New DataTable
+        Dim PatientBLL As New PatientBLL
+        Dim dt As New DataTable
         Dim InsuranceBLL As New InsuranceBLL
 
         Dim existingCredit As Double = 0
         Dim usedCredit As Double = 0
 
         Try
-            txtPatient.Value = Gencall.PatientNumberConvert(txtPatient.Value.Trim)
-            ds = InsuranceBLL.GetCreditLimit(txtPatient.Value, hdnCustomerCode.Value)
+            txtPatient.Value = PatientBLL.PatientNumberConvert(txtPatient.Value.Trim)
+            dt = InsuranceBLL.GetCreditLimit(txtPatient.Value, hdnCustomerCode.Value)
 
-            If Not ds Is Nothing Then
-                If ds.Rows.Count > 0 Then
-                    If Not IsDBNull(ds.Rows(0)("ptc_ptname")) Then
-                        txtPatName.Value = ds.Rows(0)("ptc_ptname").ToString
+            If Not dt Is Nothing Then
+                If dt.Rows.Count > 0 Then
+                    If Not IsDBNull(dt.Rows(0)("ptc_ptname")) Then
+                        txtPatName.Value = dt.Rows(0)("ptc_ptname").ToString
                     End If
                     Dim fdate As Date
                     Dim tdate As Date
 
-                    If Not IsDBNull(ds.Rows(0)("FROM_DATE")) Then
-                        genfun.ConvertToDate(ds.Rows(0)("FROM_DATE"), fdate, "dd/MM/yyyy")
+                    If Not IsDBNull(dt.Rows(0)("FROM_DATE")) Then
+                        genfun.ConvertToDate(dt.Rows(0)("FROM_DATE"), fdate, "dd/MM/yyyy")
                         txtFromdate.Value = genfun.GetDateString(fdate, "dd/MM/yyyy")
                     End If
 
-                    If Not IsDBNull(ds.Rows(0)("TO_DATE")) Then
-                        genfun.ConvertToDate(ds.Rows(0)("TO_DATE"), tdate, "dd/MM/yyyy")
+                    If Not IsDBNull(dt.Rows(0)("TO_DATE")) Then
+                        genfun.ConvertToDate(dt.Rows(0)("TO_DATE"), tdate, "dd/MM/yyyy")
                         txtTodate.Value = genfun.GetDateString(tdate, "dd/MM/yyyy")
                     End If
 
-                    If Not IsDBNull(ds.Rows(0)("CREDIT_LIMIT")) Then
-                        If Val(ds.Rows(0)("CREDIT_LIMIT")) > 0 Then
-                            txtExisting.Value = FormatNumber(ds.Rows(0)("CREDIT_LIMIT"), hfDecimalCount.Value, , , False)
-                            existingCredit = FormatNumber(ds.Rows(0)("CREDIT_LIMIT"), hfDecimalCount.Value, , , False)
+                    If Not IsDBNull(dt.Rows(0)("CREDIT_LIMIT")) Then
+                        If Val(dt.Rows(0)("CREDIT_LIMIT")) > 0 Then
+                            txtExisting.Value = FormatNumber(dt.Rows(0)("CREDIT_LIMIT"), hfDecimalCount.Value, , , False)
+                            existingCredit = FormatNumber(dt.Rows(0)("CREDIT_LIMIT"), hfDecimalCount.Value, , , False)
                         End If
                     End If
 
-                    If Not IsDBNull(ds.Rows(0)("CREDIT_GIVEN")) Then
-                        If Val(ds.Rows(0)("CREDIT_GIVEN")) > 0 Then
-                            txtUsed.Value = FormatNumber(ds.Rows(0)("CREDIT_GIVEN"), hfDecimalCount.Value, , , False)
-                            usedCredit = FormatNumber(ds.Rows(0)("CREDIT_GIVEN"), hfDecimalCount.Value, , , False)
+                    If Not IsDBNull(dt.Rows(0)("CREDIT_GIVEN")) Then
+                        If Val(dt.Rows(0)("CREDIT_GIVEN")) > 0 Then
+                            txtUsed.Value = FormatNumber(dt.Rows(0)("CREDIT_GIVEN"), hfDecimalCount.Value, , , False)
+                            usedCredit = FormatNumber(dt.Rows(0)("CREDIT_GIVEN"), hfDecimalCount.Value, , , False)
                         End If
                     End If
 
@@ -1056,8 +1056,8 @@ ResetForm:
         Dim dt As New DataTable
         Dim existingCredit As Double = 0
         Dim usedCredit As Double = 0
-        Dim Gencall As New PatientBLL
-        Dim dt1 As New DataTable
+        Dim PatientBLL As New PatientBLL
+        Dim dtPatient As New DataTable
         Dim objRegistration As New RegistrationBLL
 
         Try
@@ -1067,7 +1067,7 @@ ResetForm:
             Dim DecimalCount As String = paramData("decimalcount")
             Dim total As Double = paramData("total")
 
-            patientno = Gencall.PatientNumberConvert(patientno)
+            patientno = PatientBLL.PatientNumberConvert(patientno)
             If patientno.Length = 0 Then
                 Result.Add("message", "Invalid Patient")
                 Return Result
@@ -1080,13 +1080,13 @@ ResetForm:
                 Return Result
             End If
 
-            Dim ds As DataTable
-            ds = objRegistration.CheckBlockPatient(patientno)
-            If ds.Rows.Count > 0 Then
-                Dim ptctr As String = ds.Rows(0)("PtMsg").ToString
-                Dim ptcumshtr As String = ds.Rows(0)("PTC_STOP").ToString
-                If Not ptctr = "" And ptcumshtr = "Y" Then
-                    Result.Add("message", "Patient blocked." & ptctr & "")
+            Dim dtBlock As DataTable
+            dtBlock = objRegistration.CheckBlockPatient(patientno)
+            If dtBlock.Rows.Count > 0 Then
+                Dim stopMessage As String = dtBlock.Rows(0)("PtMsg").ToString
+                Dim stopFlag As String = dtBlock.Rows(0)("PTC_STOP").ToString
+                If Not stopMessage = "" And stopFlag = "Y" Then
+                    Result.Add("message", "Patient blocked." & stopMessage & "")
                     Return Result
                 End If
             End If
@@ -1140,12 +1140,12 @@ ResetForm:
                     Result.Add("Balance", FormatNumber(existingCredit - usedCredit, DecimalCount, , , False))
                 End If
             Else
-                dt1 = Gencall.GetPatientById(patientno, "", "", "", "")
+                dtPatient = PatientBLL.GetPatientById(patientno, "", "", "", "")
 
-                If Not dt1 Is Nothing Then
-                    If dt1.Rows.Count > 0 Then
+                If Not dtPatient Is Nothing Then
+                    If dtPatient.Rows.Count > 0 Then
                         Result.Add("patientNo", patientno)
-                        Result.Add("ptc_ptname", dt1.Rows(0)("ptc_ptname").ToString)
+                        Result.Add("ptc_ptname", dtPatient.Rows(0)("ptc_ptname").ToString)
                         Result.Add("fromdate", Date.Now.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture))
                         Result.Add("todate", Date.Now.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture))
                         Result.Add("existing", FormatNumber(0, DecimalCount, , , False))
@@ -1175,19 +1175,19 @@ ResetForm:
         Dim InsuranceBLL As New InsuranceBLL
         Dim objGenFunction As New GenFunction
         Dim dt As New DataTable
-        Dim rno, chqno, cash, cheque, CrCard, depbank, bdate, [cdate], ddldate As String
-        Dim refndate As Date
-        Dim transdate As Date
-        Dim receiptdate As Date
+        Dim rno, chqno, cashOperator, chequeOperator, bankOperator, depbank, chequeAmount, bankAmount, cashAmount As String
+        Dim refundDate As Date
+        Dim toDate As Date
+        Dim fromDate As Date
         Dim banktransdate As Date
         Dim chqdate As Date
         Dim refno As String
 
         rno = ""
 
-        Dim Gencall As New PatientBLL
+        Dim PatientBLL As New PatientBLL
         If Not txtFDate.Value = "" Then
-            If Not objGenFunction.ConvertToDate(txtFDate.Value, receiptdate, "dd/MM/yyyy") Then
+            If Not objGenFunction.ConvertToDate(txtFDate.Value, fromDate, "dd/MM/yyyy") Then
                 txtTransferDate.Text = ""
 
                 RunScript("ShowError('Warning','Enter valid from date')", False)
@@ -1199,7 +1199,7 @@ ResetForm:
         End If
 
         If Not txtTDate.Value = "" Then
-            If Not objGenFunction.ConvertToDate(txtTDate.Value, transdate, "dd/MM/yyyy") Then
+            If Not objGenFunction.ConvertToDate(txtTDate.Value, toDate, "dd/MM/yyyy") Then
                 txtTransferDate.Text = ""
 
                 RunScript("ShowError('Warning','Enter valid to date')", False)
@@ -1211,7 +1211,7 @@ ResetForm:
         End If
         Dim patno As String = ""
         If Not txtsPatient.Value = "" Then
-            patno = Gencall.PatientNumberConvert(txtsPatient.Value.Trim)
+            patno = PatientBLL.PatientNumberConvert(txtsPatient.Value.Trim)
             If patno.Length > 0 Then
                 txtsPatient.Value = patno
                 RunScript("$('#txtsPatient').val('" & patno & "');")
@@ -1226,7 +1226,7 @@ ResetForm:
 
             hdnCustomerCode.Value = ""
         End If
-        If transdate < receiptdate Then
+        If toDate < fromDate Then
             RunScript("ShowError('Warning','From date cannot greater than to date')", False)
             Exit Sub
         End If
@@ -1242,27 +1242,27 @@ ResetForm:
 
 
         If txtcashamt.Text <> "" Then
-            cash = ddlcash.SelectedItem.Text
-            ddldate = txtcashamt.Text
+            cashOperator = ddlcash.SelectedItem.Text
+            cashAmount = txtcashamt.Text
         Else
-            cash = ""
-            ddldate = ""
+            cashOperator = ""
+            cashAmount = ""
         End If
 
         If txtchqamt.Text <> "" Then
-            cheque = ddlchq.SelectedItem.Text
-            bdate = txtchqamt.Text
+            chequeOperator = ddlchq.SelectedItem.Text
+            chequeAmount = txtchqamt.Text
         Else
-            cheque = ""
-            bdate = ""
+            chequeOperator = ""
+            chequeAmount = ""
         End If
 
         If txtbankamt.Text <> "" Then
-            CrCard = ddlbankamt.SelectedItem.Text
-            [cdate] = txtbankamt.Text
+            bankOperator = ddlbankamt.SelectedItem.Text
+            bankAmount = txtbankamt.Text
         Else
-            CrCard = ""
-            [cdate] = ""
+            bankOperator = ""
+            bankAmount = ""
         End If
 
 
@@ -1272,7 +1272,7 @@ ResetForm:
 
         If Not txtrfndDate.Text = "" Then
 
-            If Not objGenFunction.ConvertToDate(txtrfndDate.Text, refndate, "dd/MM/yyyy") Then
+            If Not objGenFunction.ConvertToDate(txtrfndDate.Text, refundDate, "dd/MM/yyyy") Then
 
                 txtrfndDate.Text = ""
 
@@ -1325,7 +1325,7 @@ ResetForm:
             counterCode = hdnCounterCode.Value
         End If
 
-        dt = InsuranceBLL.GetReceiptdetl(rno, hdnCustomerCode.Value, receiptdate, transdate, counterCode, cash, ddldate, chqno, cheque, bdate, refno, CrCard, [cdate], depbank, refndate, chqdate, banktransdate, hdnmhcode.Value, patno)
+        dt = InsuranceBLL.GetReceiptdetl(rno, hdnCustomerCode.Value, fromDate, toDate, counterCode, cashOperator, cashAmount, chqno, chequeOperator, chequeAmount, refno, bankOperator, bankAmount, depbank, refundDate, chqdate, banktransdate, hdnmhcode.Value, patno)
 
         Dim num As String = dt.Rows.Count.ToString
 
