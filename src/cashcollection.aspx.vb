@@ -40,7 +40,7 @@ Partial Public Class NS_CashCollection
 
         hospital = hbll.Retrieve(objCriteria)(0)
 
-        hfDecimalCount.Value = Convert.ToDecimal(hospital.HospitalDecimal)
+        hfDecimalCount.Value = hospital.HospitalDecimal
 
         If Not Page.IsPostBack Then
 
@@ -486,8 +486,6 @@ Partial Public Class NS_CashCollection
                 Return
             End If
 
-            Dim SHcode As String = hdnrecpno.Value
-
 
             objcash.RecieptNo = hdnrecpno.Value
             If Not genfunc.ConvertToDate(txtRecDate.Text & " " & DateTime.Now.ToString("hh:mm:ss tt"), objcash.receiptDate, "dd/MM/yyyy hh:mm:ss tt") Then
@@ -500,7 +498,6 @@ Partial Public Class NS_CashCollection
             If hdnUserShift.Value = "Y" Then
                 Dim CheckStatus As String = ""
                 Dim billbll As New BillingBLL
-                Dim genfun As New GenFunction
                 CheckStatus = billbll.CheckUserShift(DateTime.Now, Session("UserCode"), Session("HoCode"))
                 If CheckStatus <> "0" Then
                     genfun.RunScript(Me, "ShowError('Warning','" & CheckStatus.Replace("'", "") & "');$('#btnSave').removeAttr('disabled');", False)
@@ -585,7 +582,7 @@ Partial Public Class NS_CashCollection
                 objcash.HospitalBank = ddlBanks.SelectedItem.Value
             End If
             If ddlSwipe.SelectedIndex > 0 Then
-                Dim swipeValue = ddlSwipe.SelectedValue.ToString
+                Dim swipeValue = ddlSwipe.SelectedValue
                 Dim delimiters(0 To 0) As Char
                 delimiters(0) = ","
                 Dim ArrayBank() As String
@@ -683,15 +680,11 @@ Partial Public Class NS_CashCollection
         Dim IndentBLL As New IndentBLL
         HospitalList = IndentBLL.GetMultiHospitalList("", "", "")
         Dim strHospitalList As New StringBuilder()
-        strHospitalList.Append("")
         Try
             Dim Insurance As New InsuranceBLL
             Dim objEclaim As New EClaimBLL
             dtCounter = Insurance.GetCounters("" & sMhCode & "")
 
-            Dim hdnCounterCode As String = ""
-
-            Dim rowValue As Integer = 0
             If objEclaim.GetMultihosp = "Y" Then
                 If HospitalList.Rows.Count > 0 Then
                     strHospitalList.AppendLine("  <div id='DivRightCloseButton' style='top: 0px;right: 4px;width: 15px;z-index: 1000;padding: 5px;cursor: pointer;height: 20px;border-bottom-color: white;border-bottom-width: 1px;background-color: rgb(211, 71, 27);'>")
@@ -767,8 +760,6 @@ Partial Public Class NS_CashCollection
             Dim objGenFunction As New GenFunction
             objGenFunction.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
             Throw
-        Finally
-
         End Try
     End Function
     Protected Sub grdReceipt_RowDataBound(sender As Object, e As GridViewRowEventArgs) Handles grdReceipt.RowDataBound
@@ -857,9 +848,8 @@ Partial Public Class NS_CashCollection
                             patientNo = ReceiptDetl.Rows(0)("RCC_PTNO").ToString
 
                             dt = InsuranceBLL.GetCreditLimit(ReceiptDetl.Rows(0)("RCC_PTNO").ToString, CustCode)
-                            Dim ConvertFlag As Boolean
                             Dim dateStr As String = ReceiptDetl.Rows(0)("RCD_DATE").ToString
-                            ConvertFlag = GenFunc.ConvertToDate(dateStr, rdate, "dd/MM/yyyy")
+                            GenFunc.ConvertToDate(dateStr, rdate, "dd/MM/yyyy")
                             If Not dt Is Nothing Then
                                 If dt.Rows.Count > 0 Then
 
@@ -915,10 +905,9 @@ ResetForm:
             chkPatient.Checked = False
             txtPatient.Value = String.Empty
 
-            Dim InsuranceBLL1 As New InsuranceBLL
             Dim objDTO As New DTO
             objDTO.MultiHospitalCode = hdnmhcode.Value
-            txtReceitNo.Value = InsuranceBLL1.GenerateReceiptNo(objDTO)
+            txtReceitNo.Value = InsuranceBLL.GenerateReceiptNo(objDTO)
             btSave.Disabled = False
             btnmClear.Disabled = False
 
@@ -1170,8 +1159,6 @@ ResetForm:
 
     Protected Sub btnSubsearch_ServerClick(sender As Object, e As EventArgs) Handles btnSubsearch.ServerClick
 
-        Dim objcash As New CollectionDTO
-        Dim ds As New DataSet
         Dim InsuranceBLL As New InsuranceBLL
         Dim objGenFunction As New GenFunction
         Dim dt As New DataTable
@@ -1326,8 +1313,6 @@ ResetForm:
         End If
 
         dt = InsuranceBLL.GetReceiptdetl(rno, hdnCustomerCode.Value, fromDate, toDate, counterCode, cashOperator, cashAmount, chqno, chequeOperator, chequeAmount, refno, bankOperator, bankAmount, depbank, refundDate, chqdate, banktransdate, hdnmhcode.Value, patno)
-
-        Dim num As String = dt.Rows.Count.ToString
 
         If dt.Rows.Count > 0 Then
             divsearch.Style("display") = "block"
