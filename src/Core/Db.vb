@@ -34,12 +34,6 @@ Namespace Cylaza.Mediware.CAS.Core
             End Using
         End Function
 
-        Public Function Execute(sql As String, ParamArray args As Object()) As Integer
-            Using conn = Open(), cmd = Command(conn, sql, args)
-                Return cmd.ExecuteNonQuery()
-            End Using
-        End Function
-
     End Module
 
 End Namespace
