@@ -1220,8 +1220,8 @@ ResetForm:
 
         If (txtsreceiptno.Text <> "") Then
             rno = txtsreceiptno.Text
-            Dim lenn As Integer = rno.Trim.Length
-            If lenn < 6 Then
+            Dim rnoLength As Integer = rno.Trim.Length
+            If rnoLength < 6 Then
                 txtsreceiptno.Text = rno.ToString.PadLeft(6, "0"c)
                 rno = txtsreceiptno.Text
             End If
